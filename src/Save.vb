@@ -1,0 +1,3 @@
+Public Class Save
+
+End Class
