@@ -18,8 +18,10 @@ Public NotInheritable Class Ui
     Private ReadOnly program As Thread
     Private ReadOnly answers As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
     Private answerTimer As System.Windows.Forms.Timer
+    Private answerFailure As Exception
 
     Public Sub New()
+        Dim earlier = Application.OpenForms.OfType(Of BRATETRA.Form1)().ToList()
         program = New Thread(Sub() BRATETRA.My.MyProject.Application.Run(New String() {}))
         program.SetApartmentState(ApartmentState.STA)
         program.IsBackground = True
@@ -28,7 +30,7 @@ Public NotInheritable Class Ui
         Do While Main Is Nothing
             If Now > until Then Throw New TimeoutException("the main window did not open")
             Thread.Sleep(50)
-            Main = Application.OpenForms.OfType(Of BRATETRA.Form1)().FirstOrDefault(Function(f) f.IsHandleCreated)
+            Main = Application.OpenForms.OfType(Of BRATETRA.Form1)().FirstOrDefault(Function(f) f.IsHandleCreated AndAlso Not earlier.Contains(f))
         Loop
         [Do](Sub()
                  answerTimer = New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
@@ -65,11 +67,25 @@ Public NotInheritable Class Ui
             If dialog Is Nothing Then Return
             answers.Dequeue()
         End SyncLock
-        answer.Value.Invoke(dialog)
+        ' Acted on later, not in the tick: Mono fires no tick while one runs, and the act may open a dialog.
+        dialog.BeginInvoke(New MethodInvoker(Sub()
+                                                 Try
+                                                     answer.Value.Invoke(dialog)
+                                                 Catch ex As Exception
+                                                     answerFailure = ex
+                                                 End Try
+                                             End Sub))
     End Sub
 
     ''' <summary>Runs a step on the program's thread and waits for it; its exception is rethrown here.</summary>
     Public Sub [Do](action As Action)
+        Run(action)
+        SyncLock answers
+            Assert.True(answers.Count = 0, "a dialog that the test expected did not show")
+        End SyncLock
+    End Sub
+
+    Private Sub Run(action As Action)
         Dim failure As Exception = Nothing
         Dim result = Main.BeginInvoke(New MethodInvoker(
             Sub()
@@ -82,15 +98,13 @@ Public NotInheritable Class Ui
         If Not result.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(30)) Then
             Throw New TimeoutException("the step did not end: a dialog is still open")
         End If
+        If failure Is Nothing Then failure = answerFailure
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
-        SyncLock answers
-            Assert.True(answers.Count = 0, "a dialog that the test expected did not show")
-        End SyncLock
     End Sub
 
     Public Function Read(Of T)(value As Func(Of T)) As T
         Dim result As T
-        [Do](Sub() result = value())
+        Run(Sub() result = value())
         Return result
     End Function
 
@@ -103,19 +117,50 @@ Public NotInheritable Class Ui
         Loop
     End Sub
 
+    ''' <summary>Starts a step that opens a modal dialog T and returns the dialog once it shows.</summary>
+    Public Function Open(Of T As Form)(opens As MethodInvoker) As T
+        Dim dialog As T = Nothing
+        Main.BeginInvoke(opens)
+        WaitFor(Function()
+                    dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                    Return dialog IsNot Nothing
+                End Function)
+        Return dialog
+    End Function
+
+    ''' <summary>
+    ''' Enters a station as a user does: Half-Wave Dipole at its typical gain (2.15 dBi), RG-8X, the
+    ''' line's length, the power and the frequency. The main window's timer then calculates.
+    ''' </summary>
+    Public Sub EnterStation(power As String, freq As String, Optional length As String = "50")
+        Expect(Of BRATETRA.GainForm)(Sub(g) g.Button1.PerformClick())
+        [Do](Sub()
+                 Click(Main.SelAntTextbox)
+                 Main.AntListBox.SelectedIndex = 1
+                 Click(Main.SelCoaxTextBox)
+                 Main.CoaxListBox.SelectedIndex = 4
+                 Main.LengthTextBox.Text = length
+                 Main.PowerTextBox.Text = power
+                 Main.FreqTextBox.Text = freq
+             End Sub)
+    End Sub
+
     ''' <summary>A user's click on a control that has no PerformClick, such as a text box.</summary>
     Public Shared Sub Click(control As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, New Object() {EventArgs.Empty})
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Main.BeginInvoke(New MethodInvoker(
-            Sub()
-                answerTimer.Dispose()
-                For Each f In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
-                    f.Close()
-                Next
-            End Sub))
+        ' The dialogs first, each ending its modal loop, then the main window, which ends the program.
+        WaitFor(Function()
+                    Dim dialogs = Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Main AndAlso Not f.InvokeRequired AndAlso f.Visible).ToList()
+                    dialogs.ForEach(Sub(f) f.Close())
+                    Return dialogs.Count = 0
+                End Function)
+        Main.BeginInvoke(New MethodInvoker(Sub()
+                                               answerTimer.Dispose()
+                                               Main.Close()
+                                           End Sub))
         program.Join(10000)
     End Sub
 End Class
