@@ -787,15 +787,15 @@ Public Class Form1
                     fortyCon = Math.Round(fortyCon, 1)
                     twentyCon = (((ERPtwenty * 1000 * numgain) / (1257)) ^ 0.5) / 100 * 3.28
                     twentyCon = Math.Round(twentyCon, 1)
-                    worstUncon = (((power * 1000 * numgain * 2.56 * freq ^ 2) / (2236)) ^ 0.5) / 100 * 3.28
+                    worstUncon = (((power * 1000 * numgain * 2.56 * freq ^ 2) / (2263)) ^ 0.5) / 100 * 3.28
                     worstUncon = Math.Round(worstUncon, 1)
-                    fullUncon = (((ERP * 1000 * numgain * freq ^ 2) / (2236)) ^ 0.5) / 100 * 3.28
+                    fullUncon = (((ERP * 1000 * numgain * freq ^ 2) / (2263)) ^ 0.5) / 100 * 3.28
                     fullUncon = Math.Round(fullUncon, 1)
-                    fiftyUncon = (((ERPfifty * 1000 * numgain * freq ^ 2) / (2236)) ^ 0.5) / 100 * 3.28
+                    fiftyUncon = (((ERPfifty * 1000 * numgain * freq ^ 2) / (2263)) ^ 0.5) / 100 * 3.28
                     fiftyUncon = Math.Round(fiftyUncon, 1)
-                    fortyUncon = (((ERPforty * 1000 * numgain * freq ^ 2) / (2236)) ^ 0.5) / 100 * 3.28
+                    fortyUncon = (((ERPforty * 1000 * numgain * freq ^ 2) / (2263)) ^ 0.5) / 100 * 3.28
                     fortyUncon = Math.Round(fortyUncon, 1)
-                    twentyUncon = (((ERPtwenty * 1000 * numgain * freq ^ 2) / (2236)) ^ 0.5) / 100 * 3.28
+                    twentyUncon = (((ERPtwenty * 1000 * numgain * freq ^ 2) / (2263)) ^ 0.5) / 100 * 3.28
                     twentyUncon = Math.Round(twentyUncon, 1)
                 End If
             End If

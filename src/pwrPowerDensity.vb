@@ -140,14 +140,14 @@ Public Class pwrPowerDensity
 
         Else
             'calc max power density as haed using worst case pwr w/o trans line loss
-            pwrworstCon = (1000 * pwrPower * pwrnumgain) / ((100 * (dist / 3.28)) ^ 2 * 12.57)
+            pwrworstCon = (2.54 * (1000 * pwrPower) * pwrnumgain) / ((100 * (dist / 3.28)) ^ 2 * 12.57)
             'calculated at full power
             pwrfullCon = (1000 * pwrERP * pwrnumgain) / ((100 * dist / 3.28) ^ 2 * 12.57)
             pwrfiftyCon = (1000 * pwrERPfifty * pwrnumgain) / ((100 * dist / 3.28) ^ 2 * 12.57)
             pwrfortyCon = (1000 * pwrERPforty * pwrnumgain) / ((100 * dist / 3.28) ^ 2 * 12.57)
             pwrtwentyCon = (1000 * pwrERPtwenty * pwrnumgain) / ((100 * dist / 3.28) ^ 2 * 12.57)
 
-            pwrworstUnCon = (1000 * pwrPower * pwrnumgain) / ((100 * dist / 3.28) ^ 2 * 12.57)
+            pwrworstUnCon = (2.54 * (1000 * pwrPower) * pwrnumgain) / ((100 * dist / 3.28) ^ 2 * 12.57)
             pwrfiftyUnCon = (1000 * pwrERPfifty * pwrnumgain) / ((100 * dist / 3.28) ^ 2 * 12.57)
             pwrfullUnCon = (1000 * pwrERP * pwrnumgain) / ((100 * dist / 3.28) ^ 2 * 12.57)
             pwrfortyUnCon = (1000 * pwrERPforty * pwrnumgain) / ((100 * dist / 3.28) ^ 2 * 12.57)

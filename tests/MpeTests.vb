@@ -145,4 +145,14 @@ Public Class MpeTests
             Assert.False(ui.Read(Function() ui.Main.SaveResultsToolStripMenuItem.Enabled))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub From134To3MHzWithoutGroundReflectionUsesTheUncontrolledLimitOf180OverFSquared()
+        Using ui As New Ui
+            ui.Do(Sub() Ui.Click(ui.Main.NoCheckBox))
+            ui.EnterStation("1500", "2.9", "0")
+            ui.WaitFor(Function() ui.Main.SaveResultsToolStripMenuItem.Enabled)
+            Assert.Equal("3.1 ft.", ui.Read(Function() ui.Main.Uncont100TextBox.Text.Trim()))
+        End Using
+    End Sub
 End Class

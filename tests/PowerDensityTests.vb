@@ -7,7 +7,8 @@ Public Class PowerDensityTests
     End Function
 
     ''' <summary>The test station calculated, its power density window open at 10 ft.</summary>
-    Private Shared Function AtTenFeet(ui As Ui) As BRATETRA.pwrPowerDensity
+    Private Shared Function AtTenFeet(ui As Ui, Optional groundReflection As Boolean = True) As BRATETRA.pwrPowerDensity
+        If Not groundReflection Then ui.Do(Sub() Ui.Click(ui.Main.NoCheckBox))
         ui.EnterStation("100", "14.2")
         ui.WaitFor(Function() ui.Main.CalculatePowerDensityToolStripMenuItem.Enabled)
         Dim p = ui.Open(Of BRATETRA.pwrPowerDensity)(Sub() ui.Main.CalculatePowerDensityToolStripMenuItem.PerformClick())
@@ -28,6 +29,16 @@ Public Class PowerDensityTests
             ui.WaitFor(Function() Not p.SaveReportToolStripMenuItem.Enabled)
             Threading.Thread.Sleep(2500)
             Assert.False(ui.Read(Function() p.SaveReportToolStripMenuItem.Enabled))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WorstCaseWithoutGroundReflectionStillIncludesIt()
+        Using ui As New Ui
+            Dim p = AtTenFeet(ui, groundReflection:=False)
+            Assert.Equal("8%", ui.Read(Function() p.PwrContWorstTextBox.Text.Trim()))
+            Assert.Equal("40%", ui.Read(Function() p.PwrUncontWorstTextBox.Text.Trim()))
+            Assert.Equal("2.8%", ui.Read(Function() p.PwrCont100TextBox.Text.Trim()))
         End Using
     End Sub
 End Class
