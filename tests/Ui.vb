@@ -19,6 +19,8 @@ Public NotInheritable Class Ui
     Private ReadOnly answers As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
     Private answerTimer As System.Windows.Forms.Timer
     Private answerFailure As Exception
+    Private shownDialog As Form
+    Private shownSince As Date
 
     Public Sub New()
         Dim earlier = Application.OpenForms.OfType(Of BRATETRA.Form1)().ToList()
@@ -64,7 +66,9 @@ Public NotInheritable Class Ui
             If answers.Count = 0 Then Return
             answer = answers.Peek()
             dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = answer.Key)
-            If dialog Is Nothing Then Return
+            ' A dialog that has just shown may still be waiting for its window: act once it has stood a while.
+            If dialog IsNot shownDialog Then shownDialog = dialog : shownSince = Now
+            If dialog Is Nothing OrElse Now < shownSince.AddMilliseconds(300) Then Return
             answers.Dequeue()
         End SyncLock
         ' Acted on later, not in the tick: Mono fires no tick while one runs, and the act may open a dialog.
