@@ -112,9 +112,8 @@ Public Class MpeTests
         Using ui As New Ui
             ui.EnterStation("100", "0.2")
             ui.ExpectMessage()
-            ui.WaitFor(Function() ui.Messages.Count = 1)
-            Assert.Equal("The FCC does not require exposure evaluation below 0.3 MHz", ui.Messages(0))
-            Assert.Equal("", ui.Read(Function() ui.Main.FreqTextBox.Text))
+            ui.WaitFor(Function() ui.Main.FreqTextBox.Text = "")
+            Assert.Equal("The FCC does not require exposure evaluation below 0.3 MHz", ui.Messages.Single())
 
             ui.Do(Sub() ui.Main.FreqTextBox.Text = "100000")
             ui.WaitFor(Function() ui.Main.CalcButton.Visible)

@@ -7,7 +7,7 @@ Public Class PowerDensityTests
     End Function
 
     ''' <summary>The test station calculated, its power density window open at 10 ft.</summary>
-    Private Shared Function AtTenFeet(ui As Ui, Optional groundReflection As Boolean = True) As BRATETRA.pwrPowerDensity
+    Friend Shared Function AtTenFeet(ui As Ui, Optional groundReflection As Boolean = True) As BRATETRA.pwrPowerDensity
         If Not groundReflection Then ui.Do(Sub() Ui.Click(ui.Main.NoCheckBox))
         ui.EnterStation("100", "14.2")
         ui.WaitFor(Function() ui.Main.CalculatePowerDensityToolStripMenuItem.Enabled)

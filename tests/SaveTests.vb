@@ -49,11 +49,7 @@ Public Class SaveTests
         Dim name = Report("PwrDensity")
         Dim mpe = Report("MPE")
         Using ui As New Ui
-            ui.EnterStation("100", "14.2")
-            ui.WaitFor(Function() ui.Main.CalculatePowerDensityToolStripMenuItem.Enabled)
-            Dim p = ui.Open(Of BRATETRA.pwrPowerDensity)(Sub() ui.Main.CalculatePowerDensityToolStripMenuItem.PerformClick())
-            ui.Do(Sub() p.DistanceTextBox.Text = "10")
-            ui.WaitFor(Function() p.SaveReportToolStripMenuItem.Enabled)
+            Dim p = PowerDensityTests.AtTenFeet(ui)
             ui.Expect(Of BRATETRA.Save)(Sub(s) EnterDetails(s, "Bob Ray"))
             ui.Do(Sub() p.SaveReportToolStripMenuItem.PerformClick())
             ui.Do(Sub() p.SaveReportToolStripMenuItem.PerformClick())
