@@ -166,5 +166,9 @@ Public NotInheritable Class Ui
                                                Main.Close()
                                            End Sub))
         program.Join(10000)
+        ' The program's forms, fonts and icons are finalized now, not when the test run unloads: Mono
+        ' can crash finalizing them then.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 End Class
