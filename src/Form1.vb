@@ -8,7 +8,7 @@ Public Class Form1
     Dim coax As Integer = 0
     Dim length As Double = 0
 
-    Public Shared power As Integer
+    Public Shared power As Single
     Public Shared ERP As Single
     Dim textERP As Single
     Dim ERPfifty As Single
@@ -137,7 +137,7 @@ Public Class Form1
         ElseIf AntListBox.SelectedIndex = 8 Then
             AddAnt()
         End If
-        If ant > 0 And coax > 0 And length > 0 And power > 0 And freq > 0 And FreqTextBox.Text <> "" And GainTextBox.Text <> "" Then
+        If ant > 0 And coax > 0 And LengthTextBox.Text <> "" And PowerTextBox.Text <> "" And FreqTextBox.Text <> "" And GainTextBox.Text <> "" Then
             Timer1.Enabled = True
         Else
             CalcButton.Visible = False
@@ -538,7 +538,7 @@ Public Class Form1
                     multPower = 0.55
                 ElseIf freq >= 900 And freq < 1240 Then
                     multPower = 0.38
-                ElseIf freq > 1240 Then
+                ElseIf freq >= 1240 Then
                     multPower = 0.35
                 End If
 
@@ -579,7 +579,7 @@ Public Class Form1
                     multPower = 0.25
                 ElseIf freq >= 2000 And freq < 2500 Then
                     multPower = 0.21
-                ElseIf freq >= 2500 And freq < 5800 Then
+                ElseIf freq >= 2500 Then
                     TooHigh()
                     Exit Sub
                 End If
@@ -613,9 +613,9 @@ Public Class Form1
                     multPower = 0.65
                 ElseIf freq >= 900 And freq < 1500 Then
                     multPower = 0.5
-                ElseIf freq > 1500 And freq < 8800 Then
+                ElseIf freq >= 1500 And freq < 8800 Then
                     multPower = 0.44
-                ElseIf freq > 8800 Then
+                ElseIf freq >= 8800 Then
                     TooHigh()
                     Exit Sub
                 End If
@@ -707,7 +707,7 @@ Public Class Form1
             PrLossTextBox.Visible = True
             numgain = 10 ^ (antgain / 10)
             ' Determines MPE Distance for Gains at Frequencies from 0.3 to 1.34 MHz
-            If freq > 0.3 And freq <= 1.34 Then
+            If freq >= 0.3 And freq <= 1.34 Then
                 If YesCheckBox.Checked = True Then
                     worstCon = (((power * 1000 * numgain * 2.56) / (1257)) ^ 0.5) / 100 * 3.28
                     worstCon = Math.Round(worstCon, 1)
@@ -1101,25 +1101,30 @@ Public Class Form1
     End Sub
 
     Private Sub SaveResultsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveResultsToolStripMenuItem.Click
-        ReportName = "c:\MPE\MPE " + SelAntTextbox.Text + Format(DateTime.Now, " MMM dd yyyy")
+        ReportName = "c:\MPE\MPE " + String.Join("-", SelAntTextbox.Text.Split(System.IO.Path.GetInvalidFileNameChars())) + Format(DateTime.Now, " MMM dd yyyy")
         ReportName = ReportName & ".txt"
-        If System.IO.File.Exists(ReportName) = False Then
-            FileID()
-            If licensee = "" Then
-                Exit Sub
+        Try
+            If System.IO.File.Exists(ReportName) = False Then
+                FileID()
+                If licensee = "" Then
+                    Exit Sub
+                End If
+                Dim sw1 As System.IO.StreamWriter = System.IO.File.CreateText(ReportName)
+                MakeMessage()
+                sw1.Write(message)
+                sw1.Flush()
+                sw1.Close()
+            Else
+                Dim sw1 As System.IO.StreamWriter = System.IO.File.AppendText(ReportName)
+                MakeMessageAppend()
+                sw1.Write(message)
+                sw1.Flush()
+                sw1.Close()
             End If
-            Dim sw1 As System.IO.StreamWriter = System.IO.File.CreateText(ReportName)
-            MakeMessage()
-            sw1.Write(message)
-            sw1.Flush()
-            sw1.Close()
-        Else
-            Dim sw1 As System.IO.StreamWriter = System.IO.File.AppendText(ReportName)
-            MakeMessageAppend()
-            sw1.Write(message)
-            sw1.Flush()
-            sw1.Close()
-        End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
+        End Try
         SavedLabel.Visible = True
         Timer2.Enabled = True
     End Sub

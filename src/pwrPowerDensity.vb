@@ -67,7 +67,7 @@ Public Class pwrPowerDensity
         dist = Val(DistanceTextBox.Text)
 
         'Calculate MPE, Power Density and enter text in result boxes
-        If (pwrfreq > 0.3 And pwrfreq <= 1.34) Then
+        If (pwrfreq >= 0.3 And pwrfreq <= 1.34) Then
             pwrdensityCon = 100
             pwrdensityUncon = 100
         End If
@@ -306,33 +306,38 @@ Public Class pwrPowerDensity
 
     Private Sub SaveReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveReportToolStripMenuItem.Click
 
-        ' One file per antenna text per day. Whatever text is in the antenna box becomes part of
-        ' the file path.
-        pwrReportName = "c:\MPE\PwrDensity " & Form1.SelAntTextbox.Text & Format(DateTime.Now, " MMM dd yyyy")
+        ' One file per antenna text per day. The antenna box's text becomes part of the file name,
+        ' with each character that a file name can't hold replaced by "-".
+        pwrReportName = "c:\MPE\PwrDensity " & String.Join("-", Form1.SelAntTextbox.Text.Split(Path.GetInvalidFileNameChars())) & Format(DateTime.Now, " MMM dd yyyy")
         pwrReportName += ".txt"
 
         Dim SW As StreamWriter
         ' The first save of the day for a given antenna creates the file with the station header.
         ' Later saves to the same name append a block without the header.
-        If Not File.Exists(pwrReportName) Then
-            ' The Return inside pwrFileID leaves only pwrFileID, so the licensee is checked again
-            ' here to stop the save.
-            pwrFileID()
-            If Form1.licensee = "" Then
-                Exit Sub
+        Try
+            If Not File.Exists(pwrReportName) Then
+                ' The Return inside pwrFileID leaves only pwrFileID, so the licensee is checked again
+                ' here to stop the save.
+                pwrFileID()
+                If Form1.licensee = "" Then
+                    Exit Sub
+                End If
+                SW = File.CreateText(pwrReportName)
+                MakeMessage()
+                SW.Write(message)
+                SW.Flush()
+                SW.Close()
+            Else
+                SW = File.AppendText(pwrReportName)
+                MakeMessageAppend()
+                SW.Write(message)
+                SW.Flush()
+                SW.Close()
             End If
-            SW = File.CreateText(pwrReportName)
-            MakeMessage()
-            SW.Write(message)
-            SW.Flush()
-            SW.Close()
-        Else
-            SW = File.AppendText(pwrReportName)
-            MakeMessageAppend()
-            SW.Write(message)
-            SW.Flush()
-            SW.Close()
-        End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
+        End Try
 
 
         SavedLabel.Visible = True

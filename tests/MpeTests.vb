@@ -108,6 +108,24 @@ Public Class MpeTests
     End Sub
 
     <Fact>
+    Public Sub AntennaPickedLastStartsTheCalculationAtAFractionalPower()
+        Using ui As New Ui
+            ui.Expect(Of BRATETRA.GainForm)(Sub(g) g.Button1.PerformClick())
+            ui.Do(Sub()
+                      Ui.Click(ui.Main.SelCoaxTextBox)
+                      ui.Main.CoaxListBox.SelectedIndex = 4
+                      ui.Main.LengthTextBox.Text = "0"
+                      ui.Main.PowerTextBox.Text = "2.5"
+                      ui.Main.FreqTextBox.Text = "14.2"
+                      Ui.Click(ui.Main.SelAntTextbox)
+                      ui.Main.AntListBox.SelectedIndex = 1
+                  End Sub)
+            ui.WaitFor(Function() ui.Main.SaveResultsToolStripMenuItem.Enabled)
+            Assert.Equal("2.5", ui.Read(Function() ui.Main.CalcPwrTextBox.Text.Trim()))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FrequencyLineAndPowerOutOfRangeEachShowTheirMessage()
         Using ui As New Ui
             ui.EnterStation("100", "0.2")
@@ -134,13 +152,23 @@ Public Class MpeTests
             Assert.Equal("", ui.Read(Function() ui.Main.FreqTextBox.Text))
 
             ui.Do(Sub()
+                      Ui.Click(ui.Main.SelCoaxTextBox)
+                      ui.Main.CoaxListBox.SelectedIndex = 9
+                      ui.Main.FreqTextBox.Text = "5800"
+                  End Sub)
+            ui.WaitFor(Function() ui.Main.CalcButton.Visible)
+            ui.ExpectMessage()
+            ui.Do(Sub() ui.Main.CalcButton.PerformClick())
+            Assert.StartsWith("This transmission line exhibits excessive attenuation", ui.Messages(3))
+
+            ui.Do(Sub()
                       ui.Main.PowerTextBox.Text = "1"
                       ui.Main.FreqTextBox.Text = "14.2"
                   End Sub)
             ui.WaitFor(Function() ui.Main.CalcButton.Visible)
             ui.ExpectMessage()
             ui.Do(Sub() ui.Main.CalcButton.PerformClick())
-            Assert.StartsWith("Cannot calculate MPE.", ui.Messages(3))
+            Assert.StartsWith("Cannot calculate MPE.", ui.Messages(4))
             Assert.False(ui.Read(Function() ui.Main.SaveResultsToolStripMenuItem.Enabled))
         End Using
     End Sub

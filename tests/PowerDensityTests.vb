@@ -7,9 +7,9 @@ Public Class PowerDensityTests
     End Function
 
     ''' <summary>The test station calculated, its power density window open at 10 ft.</summary>
-    Friend Shared Function AtTenFeet(ui As Ui, Optional groundReflection As Boolean = True) As BRATETRA.pwrPowerDensity
+    Friend Shared Function AtTenFeet(ui As Ui, Optional groundReflection As Boolean = True, Optional antenna As String = Nothing) As BRATETRA.pwrPowerDensity
         If Not groundReflection Then ui.Do(Sub() Ui.Click(ui.Main.NoCheckBox))
-        ui.EnterStation("100", "14.2")
+        ui.EnterStation("100", "14.2", antenna:=antenna)
         ui.WaitFor(Function() ui.Main.CalculatePowerDensityToolStripMenuItem.Enabled)
         Dim p = ui.Open(Of BRATETRA.pwrPowerDensity)(Sub() ui.Main.CalculatePowerDensityToolStripMenuItem.PerformClick())
         ui.Do(Sub() p.DistanceTextBox.Text = "10")

@@ -3,8 +3,8 @@ Imports System.IO
 Public Class SaveTests
 
     ''' <summary>The report's name as the windows make it: literal under Mono, in the working folder.</summary>
-    Private Shared Function Report(kind As String) As String
-        Dim name = "c:\MPE\" & kind & " Half-Wave Dipole" & Format(DateTime.Now, " MMM dd yyyy") & ".txt"
+    Private Shared Function Report(kind As String, Optional antenna As String = "Half-Wave Dipole") As String
+        Dim name = "c:\MPE\" & kind & " " & antenna & Format(DateTime.Now, " MMM dd yyyy") & ".txt"
         File.Delete(name)
         Return name
     End Function
@@ -65,6 +65,28 @@ Public Class SaveTests
         Assert.Equal(2, Count(text, "Distance from the point of interest to the antenna: 10 feet"))
         Assert.Equal(2, Count(text, "Uncontrolled Environment:  40%"))
         Assert.StartsWith("RESULTS OF STATION EVALUATION FOR:" & vbNewLine & vbNewLine & "Bob Ray W1XYZ", later)
+    End Sub
+
+    <Fact>
+    Public Sub AntennaNameWithASlashIsSavedUnderADashFromBothWindows()
+        BRATETRA.Form1.licensee = ""
+        Dim name = Report("PwrDensity", "5-8 Wave")
+        Dim mpe = Report("MPE", "5-8 Wave")
+        Using ui As New Ui
+            Dim p = PowerDensityTests.AtTenFeet(ui, antenna:="5/8 Wave")
+            ui.Expect(Of BRATETRA.Save)(Sub(s) EnterDetails(s, "Ann Lee"))
+            ui.Do(Sub() p.SaveReportToolStripMenuItem.PerformClick())
+            Assert.True(ui.Read(Function() p.SavedLabel.Visible))
+            ui.Do(Sub() p.CancelToolStripMenuItem.PerformClick())
+            ui.Do(Sub() ui.Main.SaveResultsToolStripMenuItem.PerformClick())
+            Assert.True(ui.Read(Function() ui.Main.SavedLabel.Visible))
+        End Using
+        Dim text = File.ReadAllText(name)
+        Dim later = File.ReadAllText(mpe)
+        File.Delete(name)
+        File.Delete(mpe)
+        Assert.Contains("Antenna Type: 5/8 Wave", text)
+        Assert.Contains("Antenna Type: 5/8 Wave", later)
     End Sub
 
     <Fact>

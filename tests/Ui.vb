@@ -133,14 +133,22 @@ Public NotInheritable Class Ui
     End Function
 
     ''' <summary>
-    ''' Enters a station as a user does: Half-Wave Dipole at its typical gain (2.15 dBi), RG-8X, the
-    ''' line's length, the power and the frequency. The main window's timer then calculates.
+    ''' Enters a station as a user does: Half-Wave Dipole at its typical gain (2.15 dBi), or another
+    ''' antenna by name at 3 dBi, RG-8X, the line's length, the power and the frequency. The main
+    ''' window's timer then calculates.
     ''' </summary>
-    Public Sub EnterStation(power As String, freq As String, Optional length As String = "50")
-        Expect(Of BRATETRA.GainForm)(Sub(g) g.Button1.PerformClick())
+    Public Sub EnterStation(power As String, freq As String, Optional length As String = "50", Optional antenna As String = Nothing)
+        If antenna IsNot Nothing Then Expect(Of BRATETRA.OtherAnt)(Sub(o)
+                                                                       o.AntTextBox.Text = antenna
+                                                                       o.OKButton.PerformClick()
+                                                                   End Sub)
+        Expect(Of BRATETRA.GainForm)(Sub(g)
+                                         If antenna IsNot Nothing Then g.TextBox1.Text = "3"
+                                         g.Button1.PerformClick()
+                                     End Sub)
         [Do](Sub()
                  Click(Main.SelAntTextbox)
-                 Main.AntListBox.SelectedIndex = 1
+                 Main.AntListBox.SelectedIndex = If(antenna Is Nothing, 1, 8)
                  Click(Main.SelCoaxTextBox)
                  Main.CoaxListBox.SelectedIndex = 4
                  Main.LengthTextBox.Text = length
