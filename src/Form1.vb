@@ -753,7 +753,7 @@ Public Class Form1
                 End If
             End If
 
-            ' Determines MPE Distance for Gains at Frequencies from 1.340000000000002 to 3 MHz
+            ' Determines MPE Distance for Gains at Frequencies from 1.34 to 3 MHz
             If freq > 1.34 And freq <= 3.0 Then
                 If YesCheckBox.Checked = True Then
                     worstCon = (((power * 1000 * numgain * 2.56) / (1257)) ^ 0.5) / 100 * 3.28
@@ -800,7 +800,7 @@ Public Class Form1
                 End If
             End If
 
-            'Determines MPE Distance for Gains at Frequencies from 3.00000000000002 to 30 MHz
+            'Determines MPE Distance for Gains at Frequencies from 3 to 30 MHz
             If freq > 3.0 And freq <= 30.0 Then
                 If YesCheckBox.Checked = True Then
                     worstCon = (((power * 1000 * numgain * 2.56 * freq ^ 2) / (11310)) ^ 0.5) / 100 * 3.28
@@ -847,7 +847,7 @@ Public Class Form1
                 End If
             End If
 
-            ' Determines MPE Distance for Gains at Frequencies from 30.0000000000002 to 300 MHz
+            ' Determines MPE Distance for Gains at Frequencies from 30 to 300 MHz
             If freq > 30.0 And freq <= 300.0 Then
                 If YesCheckBox.Checked = True Then
                     worstCon = (((power * 1000 * numgain * 2.56) / 12.6) ^ 0.5) / 100 * 3.28
@@ -894,7 +894,7 @@ Public Class Form1
                 End If
             End If
 
-            'Determines MPE Distance for Gains at Frequencies from 300.0000000000002 to 1500 MHz
+            'Determines MPE Distance for Gains at Frequencies from 300 to 1500 MHz
             If freq > 300.0 And freq <= 1500.0 Then
                 If YesCheckBox.Checked = True Then
                     worstCon = (((power * 1000 * numgain * 2.56 * 300) / (12.56 * freq)) ^ 0.5) / 100 * 3.28
@@ -941,7 +941,7 @@ Public Class Form1
                 End If
             End If
 
-            ' Determines MPE Distance for Gains at Frequencies from 1500.00000000000 to 100000 MHz
+            ' Determines MPE Distance for Gains at Frequencies from 1500 to 100000 MHz
             If freq > 1500.0 And freq <= 100000 Then
                 If YesCheckBox.Checked = True Then
                     worstCon = (((power * 1000 * numgain * 2.56) / 62.8) ^ 0.5) / 100 * 3.28
