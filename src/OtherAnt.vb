@@ -23,7 +23,7 @@ Public Class OtherAnt
     ''' <summary>
     ''' This leaves NewAnt empty, just as OK does for an empty box.
     ''' </summary>
-    Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OthAntCancelButton.Click
+    Private Sub OthAntCancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OthAntCancelButton.Click
         NewAnt = ""
         DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
